@@ -1,0 +1,66 @@
+using System;
+using System.Linq;
+using System.Windows.Forms;
+using Meteo.Properties;
+using System.IO;
+
+namespace Meteo.Settings
+{
+    public partial class ProjectsSettings : OptionsPanel
+    {
+        /// <summary>
+        /// The list is filled as soon as the panel is built, so a Default project exists and is
+        /// selected before the panel is shown.
+        /// </summary>
+        public ProjectsSettings()
+        {
+            InitializeComponent();
+            updateLBox();
+        }
+
+        public void updateLBox()
+        {
+            // LogLoc is expected to end with a backslash, which LogSettings appends when the
+            // folder is chosen; without it "Projects" would be joined onto the folder name.
+            String loc = Log.Default.LogLoc + @"Projects\";
+            DirectoryInfo dInfo = new DirectoryInfo(loc);
+            //adds all directories in the project folder as items in the listbox
+            if (dInfo.Exists)
+            {
+                DirectoryInfo[] projInfo = dInfo.GetDirectories();
+                // Items are DirectoryInfo objects, and their ToString gives the folder name used
+                // to build the project path.
+                projLBox.DataSource = projInfo;
+                try
+                {
+                    // First throws when no "Default" folder exists; the catch creates it and
+                    // rebuilds the list, and that second pass finds it.
+                    projLBox.SelectedItem = projInfo.First(x => x.Name == "Default");
+                }
+                catch (Exception)
+                {
+                    //creates the default project folder if it does not exist
+                    System.IO.Directory.CreateDirectory(Log.Default.LogLoc + @"Projects\Default");
+                    updateLBox();
+                }
+            }
+            else
+                this.Enabled = false;
+        }
+        private void projLBox_SelectedIndexChanged(object sender, EventArgs e)
+        {
+            //for each project, there is also a folder designating the folder to save logs to
+            Log.Default.currentProjectFolder = Log.Default.LogLoc + @"Projects\" + projLBox.SelectedItem.ToString() + @"\";
+        }
+
+        private void addProjBtn_Click(object sender, EventArgs e)
+        {
+            //creates the new project folders
+            System.IO.Directory.CreateDirectory(Log.Default.LogLoc + @"Projects\" + projNameTBox.Text);
+            // The name box is cleared before the refresh so the next project starts empty.
+            projNameTBox.Text = "";
+            updateLBox();
+        }
+
+    }
+}
