@@ -25,7 +25,7 @@ namespace Meteo
 
         public ObservableCollection<Temp> DatiFiltrati { get; set; } = new();
 
-        public DateTime? DataFiltro = DateTime.Today;
+        public DateTime? DataFiltro { get; set; } = DateTime.Today;
 
         public MainViewModel()
         {

@@ -194,7 +194,6 @@ namespace Meteo.Settings
             this.dbGBox.TabIndex = 24;
             this.dbGBox.TabStop = false;
             this.dbGBox.Text = "Database";
-            this.dbGBox.Visible = false;
             // 
             // dbBtn
             // 
