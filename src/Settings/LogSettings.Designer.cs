@@ -25,6 +25,7 @@ namespace Meteo.Settings
             this.ApplyButton = new System.Windows.Forms.Button();
             this.groupBox2 = new GroupBoxBorder();
             this.FileLoc = new System.Windows.Forms.TextBox();
+            this.ChangeButton = new System.Windows.Forms.Button();
             this.dbGBox = new GroupBoxBorder();
             this.dbBtn = new System.Windows.Forms.Button();
             this.pwBox = new System.Windows.Forms.TextBox();
@@ -133,6 +134,8 @@ namespace Meteo.Settings
             this.manualTime.Margin = new System.Windows.Forms.Padding(8, 7, 8, 7);
             this.manualTime.Mask = "00:00";
             this.manualTime.Name = "manualTime";
+            // Mono's MaskedTextBox raises no KeyPress, so there only the mask refuses a space.
+            this.manualTime.ResetOnSpace = false;
             this.manualTime.Size = new System.Drawing.Size(179, 38);
             this.manualTime.TabIndex = 20;
             this.manualTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Center;
@@ -156,6 +159,7 @@ namespace Meteo.Settings
             this.groupBox2.CheckBox = false;
             this.groupBox2.CheckBoxChecked = false;
             this.groupBox2.Controls.Add(this.FileLoc);
+            this.groupBox2.Controls.Add(this.ChangeButton);
             this.groupBox2.Location = new System.Drawing.Point(6, 284);
             this.groupBox2.Name = "groupBox2";
             this.groupBox2.Size = new System.Drawing.Size(468, 92);
@@ -169,8 +173,18 @@ namespace Meteo.Settings
             this.FileLoc.Margin = new System.Windows.Forms.Padding(8, 7, 8, 7);
             this.FileLoc.Name = "FileLoc";
             this.FileLoc.ReadOnly = true;
-            this.FileLoc.Size = new System.Drawing.Size(443, 38);
+            this.FileLoc.Size = new System.Drawing.Size(300, 38);
             this.FileLoc.TabIndex = 17;
+            // 
+            // ChangeButton
+            // 
+            this.ChangeButton.Location = new System.Drawing.Point(320, 39);
+            this.ChangeButton.Name = "ChangeButton";
+            this.ChangeButton.Size = new System.Drawing.Size(134, 43);
+            this.ChangeButton.TabIndex = 18;
+            this.ChangeButton.Text = "Change";
+            this.ChangeButton.UseVisualStyleBackColor = true;
+            this.ChangeButton.Click += new System.EventHandler(this.ChangeButton_Click);
             // 
             // dbGBox
             // 
@@ -314,6 +328,7 @@ namespace Meteo.Settings
 
         private System.Windows.Forms.MaskedTextBox manualTime;
         private System.Windows.Forms.TextBox FileLoc;
+        private System.Windows.Forms.Button ChangeButton;
         private System.Windows.Forms.Button ApplyButton;
         private System.Windows.Forms.RadioButton ByFileSize;
         private System.Windows.Forms.RadioButton Disable;

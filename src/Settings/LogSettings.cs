@@ -71,9 +71,9 @@ namespace Meteo.Settings
             if (logPath.ShowDialog() == DialogResult.OK)
             {
                 FileLoc.Text = logPath.SelectedPath;
-                // The backslash is appended because the project code joins "Projects\" straight
+                // The separator is appended because the project code joins "Projects" straight
                 // onto LogLoc.
-                Log.Default.LogLoc = FileLoc.Text + @"\";
+                Log.Default.LogLoc = FileLoc.Text + System.IO.Path.DirectorySeparatorChar;
                 Log.Default.Save();
             }
         }
@@ -82,8 +82,8 @@ namespace Meteo.Settings
         {
             if (ByTime.Checked)
             {
-                // With the "00:00" mask, a text of "" means the box was left blank.
-                if (!manualTime.Text.Equals(""))
+                // With the "00:00" mask, a blank box reads as "  :".
+                if (!manualTime.Text.Trim(' ', ':').Equals(""))
                 {
                     TimeSpan temp;
                     if (TimeSpan.TryParse(manualTime.Text, out temp))
@@ -108,8 +108,8 @@ namespace Meteo.Settings
             else if (ByFileSize.Checked)
             {
                 // With the "0000 kbytes" mask the text includes the 7-character literal " kbytes",
-                // so "1024 kbytes" becomes "1024".
-                String temp = fileSize.Text.Substring(0, fileSize.Text.Length - 7);
+                // so "1024 kbytes" becomes "1024" and a blank box "".
+                String temp = fileSize.Text.Substring(0, fileSize.Text.Length - 7).Trim();
                 if (!temp.Equals(""))
                 {
                     // The size is stored as a double in kilobytes, for example 1024.

@@ -20,16 +20,16 @@ namespace Meteo.Settings
 
         public void updateLBox()
         {
-            // LogLoc is expected to end with a backslash, which LogSettings appends when the
+            // LogLoc is expected to end with the separator, which LogSettings appends when the
             // folder is chosen; without it "Projects" would be joined onto the folder name.
-            String loc = Log.Default.LogLoc + @"Projects\";
+            String loc = Log.Default.LogLoc + "Projects" + Path.DirectorySeparatorChar;
             DirectoryInfo dInfo = new DirectoryInfo(loc);
             //adds all directories in the project folder as items in the listbox
             if (dInfo.Exists)
             {
                 DirectoryInfo[] projInfo = dInfo.GetDirectories();
-                // Items are DirectoryInfo objects, and their ToString gives the folder name used
-                // to build the project path.
+                // Items are DirectoryInfo objects; their Name is shown and builds the project path.
+                projLBox.DisplayMember = "Name";
                 projLBox.DataSource = projInfo;
                 try
                 {
@@ -40,7 +40,7 @@ namespace Meteo.Settings
                 catch (Exception)
                 {
                     //creates the default project folder if it does not exist
-                    System.IO.Directory.CreateDirectory(Log.Default.LogLoc + @"Projects\Default");
+                    System.IO.Directory.CreateDirectory(loc + "Default");
                     updateLBox();
                 }
             }
@@ -50,13 +50,13 @@ namespace Meteo.Settings
         private void projLBox_SelectedIndexChanged(object sender, EventArgs e)
         {
             //for each project, there is also a folder designating the folder to save logs to
-            Log.Default.currentProjectFolder = Log.Default.LogLoc + @"Projects\" + projLBox.SelectedItem.ToString() + @"\";
+            Log.Default.currentProjectFolder = Log.Default.LogLoc + "Projects" + Path.DirectorySeparatorChar + ((DirectoryInfo)projLBox.SelectedItem).Name + Path.DirectorySeparatorChar;
         }
 
         private void addProjBtn_Click(object sender, EventArgs e)
         {
             //creates the new project folders
-            System.IO.Directory.CreateDirectory(Log.Default.LogLoc + @"Projects\" + projNameTBox.Text);
+            System.IO.Directory.CreateDirectory(Log.Default.LogLoc + "Projects" + Path.DirectorySeparatorChar + projNameTBox.Text);
             // The name box is cleared before the refresh so the next project starts empty.
             projNameTBox.Text = "";
             updateLBox();

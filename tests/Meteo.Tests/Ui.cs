@@ -26,19 +26,23 @@ public class Ui : IDisposable
         DB.Default.database = "meteo_test";
     }
 
-    protected MeteoForm Show()
+    protected MeteoForm Show(int tab = 0)
     {
         form?.Dispose();
         form = new MeteoForm();
         form.Show();
+        form.Controls.OfType<TabControl>().Single().SelectedIndex = tab;
         Application.DoEvents();
         return form;
     }
 
     protected T Find<T>(string name) where T : Control => (T)form.Controls.Find(name, true).Single();
 
-    /// <summary>Runs the action and answers the dialog it opens with its default button; returns the dialog's title.</summary>
-    protected static string AnswerDialog(Action action)
+    /// <summary>
+    /// Runs the action and answers the dialog it opens: fills it in with answer, then takes its
+    /// default button. Returns the dialog's title.
+    /// </summary>
+    protected static string AnswerDialog(Action action, Action<Form> answer = null)
     {
         string title = null;
         using var timer = new Timer { Interval = 50 };
@@ -47,6 +51,7 @@ public class Ui : IDisposable
             foreach (Form dialog in Application.OpenForms.Cast<Form>().Where(f => f.Modal).ToList())
             {
                 title = dialog.Text;
+                answer?.Invoke(dialog);
                 if (dialog.AcceptButton != null) dialog.AcceptButton.PerformClick(); else dialog.Close();
             }
         };
