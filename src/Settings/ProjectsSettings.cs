@@ -34,8 +34,9 @@ namespace Meteo.Settings
                 try
                 {
                     // First throws when no "Default" folder exists; the catch creates it and
-                    // rebuilds the list, and that second pass finds it.
-                    projLBox.SelectedItem = projInfo.First(x => x.Name == "Default");
+                    // rebuilds the list, and that second pass finds it. The match ignores case, as
+                    // Windows does, so an existing "default" is taken instead of created again.
+                    projLBox.SelectedItem = projInfo.First(x => x.Name.Equals("Default", StringComparison.OrdinalIgnoreCase));
                 }
                 catch (Exception)
                 {

@@ -139,4 +139,15 @@ public class SettingsPanelsTests : Ui
         list.SelectedItem = list.Items.Cast<object>().Single(item => list.GetItemText(item) == "Beta");
         Assert.Equal(projects + "Beta" + sep, Log.Default.currentProjectFolder);
     }
+
+    [Fact]
+    public void ProjectsTakesAFolderNamedDefaultInOtherLetterCase()
+    {
+        Directory.CreateDirectory(logLoc + "Projects" + sep + "default");
+        Show(tab: 1);
+        var list = Find<ListBox>("projLBox");
+
+        Assert.Equal(new[] { "default" }, list.Items.Cast<object>().Select(list.GetItemText));
+        Assert.Equal("default", list.GetItemText(list.SelectedItem));
+    }
 }
