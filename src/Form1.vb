@@ -57,7 +57,7 @@ Public Class Form1
         Tmpros1 = (bb * cc) / (aa - cc)
 
         Tmpros = CStr(Tmpros1)
-        Tmpros = Tmpros.Substring(0, 4)
+        Tmpros = CStr(Fix(Tmpros * 10) / 10)
 
         Tros.Text = "TDew = " & Int(10 * Tmpros) / 10 & " °C"
 
