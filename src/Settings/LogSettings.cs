@@ -209,17 +209,19 @@ namespace Meteo.Settings
             Size size = TextRenderer.MeasureText(((RadioButton)sender).Text, ((RadioButton)sender).Font);
 
             // Create the area that text will fit.
-            Rectangle area = e.ClipRectangle;
+            Rectangle area = ((RadioButton)sender).ClientRectangle;
             // The text is shifted 30 pixels right to leave room for the icon drawn near x = -3.
             area.X += 30;
             area.Width = size.Width;
             area.Height = size.Height;
 
             // Background color of the radio button. Used to erase the original dot.
-            e.Graphics.FillRectangle(new SolidBrush(((RadioButton)sender).BackColor), ((RadioButton)sender).DisplayRectangle);
+            using (SolidBrush back = new SolidBrush(((RadioButton)sender).BackColor))
+                e.Graphics.FillRectangle(back, ((RadioButton)sender).DisplayRectangle);
 
             // Draw the text on the new area.
-            e.Graphics.DrawString(((RadioButton)sender).Text, ((RadioButton)sender).Font, new SolidBrush(((RadioButton)sender).ForeColor), area);
+            using (SolidBrush fore = new SolidBrush(((RadioButton)sender).ForeColor))
+                e.Graphics.DrawString(((RadioButton)sender).Text, ((RadioButton)sender).Font, fore, area);
             // The icon is drawn after the background fill, so it replaces the default dot instead
             // of being erased by the fill.
             if (((RadioButton)sender).Checked)
