@@ -202,29 +202,31 @@ namespace Meteo.Settings
         /// <param name="e"></param>
         private void OnPaint(Object sender, PaintEventArgs e)
         {
+            RadioButton button = (RadioButton)sender;
+
             // Get the size of the radio button text and font.
             // Note: setting the textbox to false makes radio button 
             // overlap with text. Good in this case.
 
-            Size size = TextRenderer.MeasureText(((RadioButton)sender).Text, ((RadioButton)sender).Font);
+            Size size = TextRenderer.MeasureText(button.Text, button.Font);
 
             // Create the area that text will fit.
-            Rectangle area = ((RadioButton)sender).ClientRectangle;
+            Rectangle area = button.ClientRectangle;
             // The text is shifted 30 pixels right to leave room for the icon drawn near x = -3.
             area.X += 30;
             area.Width = size.Width;
             area.Height = size.Height;
 
             // Background color of the radio button. Used to erase the original dot.
-            using (SolidBrush back = new SolidBrush(((RadioButton)sender).BackColor))
-                e.Graphics.FillRectangle(back, ((RadioButton)sender).DisplayRectangle);
+            using (SolidBrush back = new SolidBrush(button.BackColor))
+                e.Graphics.FillRectangle(back, button.DisplayRectangle);
 
             // Draw the text on the new area.
-            using (SolidBrush fore = new SolidBrush(((RadioButton)sender).ForeColor))
-                e.Graphics.DrawString(((RadioButton)sender).Text, ((RadioButton)sender).Font, fore, area);
+            using (SolidBrush fore = new SolidBrush(button.ForeColor))
+                e.Graphics.DrawString(button.Text, button.Font, fore, area);
             // The icon is drawn after the background fill, so it replaces the default dot instead
             // of being erased by the fill.
-            if (((RadioButton)sender).Checked)
+            if (button.Checked)
                 e.Graphics.DrawIcon(Resources.CheckedCBox, -3, 2);
             else
                 e.Graphics.DrawIcon(Resources.UncheckedCBox, -2, 2);
