@@ -85,10 +85,10 @@ namespace Meteo.Settings
                 // With the "00:00" mask, a blank box reads as "  :".
                 if (!manualTime.Text.Trim(' ', ':').Equals(""))
                 {
-                    TimeSpan temp;
-                    if (TimeSpan.TryParse(manualTime.Text, out temp))
+                    TimeSpan time;
+                    if (TimeSpan.TryParse(manualTime.Text, out time))
                     {
-                        Log.Default.FileTime = temp;
+                        Log.Default.FileTime = time;
                         Log.Default.SizeTime = 'T';
                     }
                     else
@@ -109,11 +109,11 @@ namespace Meteo.Settings
             {
                 // With the "0000 kbytes" mask the text includes the 7-character literal " kbytes",
                 // so "1024 kbytes" becomes "1024" and a blank box "".
-                String temp = fileSize.Text.Substring(0, fileSize.Text.Length - 7).Trim();
-                if (!temp.Equals(""))
+                String size = fileSize.Text.Substring(0, fileSize.Text.Length - 7).Trim();
+                if (!size.Equals(""))
                 {
                     // The size is stored as a double in kilobytes, for example 1024.
-                    Log.Default.FileSize = double.Parse(temp);
+                    Log.Default.FileSize = double.Parse(size);
                     Log.Default.SizeTime = 'S';
                 }
                 else
@@ -185,13 +185,13 @@ namespace Meteo.Settings
         /// <summary>
         /// true unlocks the connection fields for editing, and false locks them.
         /// </summary>
-        public void switchEnable(bool type)
+        public void switchEnable(bool enable)
         {
-            ipBox.Enabled = type;
-            pwBox.Enabled = type;
-            portBox.Enabled = type;
-            dbBox.Enabled = type;
-            userBox.Enabled = type;
+            ipBox.Enabled = enable;
+            pwBox.Enabled = enable;
+            portBox.Enabled = enable;
+            dbBox.Enabled = enable;
+            userBox.Enabled = enable;
         }
 
         /// <summary>
